@@ -29,7 +29,7 @@ Public Class about
         link.Top = 500
 
         ' Case-insensitive match; 20 ms halves the scroll speed.
-        If InStr(My.Computer.Info.OSFullName, "Vista", 1) Then
+        If InStr(My.Computer.Info.OSFullName, "Vista", CompareMethod.Text) Then
             Loader.Interval = 20
         Else : Loader.Interval = 10
         End If
