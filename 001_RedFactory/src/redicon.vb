@@ -31,6 +31,9 @@ Public Class redicon
     End Sub
 
     Private Sub garmezo_last_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_last.Tick
+        ' Under Mono a process that ends during the loop throws on ProcessName; the failed test then
+        ' counts as found, and the next tick looks again.
+        On Error Resume Next
         Dim LastFound As Long
         Dim all_instance As Diagnostics.Process() = Diagnostics.Process.GetProcesses()
         For i As Integer = 0 To UBound(all_instance)
