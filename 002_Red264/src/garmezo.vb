@@ -247,6 +247,9 @@ Public Class garmezo
         garmezo_ini.Text = "Initialisation de l'encodage..."
     End Sub
     Private Sub garmezo_encoder_get_app()
+        ' Mono's Windows Forms are not thread-safe, so the body runs on the UI thread; its polling
+        ' loops let the window, and Stop, answer in the meantime.
+        If Me.InvokeRequired Then Me.Invoke(New MethodInvoker(AddressOf garmezo_encoder_get_app)) : Exit Sub
         Dim garmezo_encbitrate As Long = (garmezo_calcul_bitrate() * 1000)
         Dim garmezo_anim_s As String = ""
         Dim garmezo_st As StreamReader
@@ -344,6 +347,7 @@ Public Class garmezo
             garmezo_progress.Maximum = garmezo_vidsf.Text * (1024 ^ 2)
             garmezo_progress.Value = 0
             Do Until garmezo_proco.HasExited = True
+                Application.DoEvents()
                 ' Int(3 × Rnd() + 1) is 1, 2 or 3, so the file size is read on about a third of
                 ' the loop's iterations.
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
@@ -365,6 +369,7 @@ Public Class garmezo
             garmezo_progress.Maximum = 100
             garmezo_progress.Value = 0
             Do Until garmezo_proco.HasExited = True
+                Application.DoEvents()
                 garmezo_line = garmezo_st.ReadLine
                 ' In the first pass, the text after the first "*" up to the first "." is read as a
                 ' whole percent. Reaching 100 moves on to the second pass.
@@ -387,6 +392,7 @@ Public Class garmezo
             garmezo_progress.Value = 0
             garmezo_st.Close()
             Do Until garmezo_proco.HasExited = True
+                Application.DoEvents()
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
