@@ -117,13 +117,14 @@ Public Class Red264Tests
     <InlineData("VBR", "vbr")>
     Public Sub Encode_RunsTheEncoderThenEnds(ByVal mode As String, ByVal rcmode As String)
         Dim mp4 As String = Path.Combine(TempFolder(), "film.mp4")
-        Dim output As String = RunChild("encode", mode, "700", mp4)
+        ' A DVD-sized output: its video size in bytes is beyond what the progress bar can hold.
+        Dim output As String = RunChild("encode", mode, "4700", mp4)
         Assert.Contains("Rate control: " & rcmode, output)
-        Assert.Contains("Bitrate: 1398000", output)
+        Assert.Contains("Bitrate: 10718000", output)
         Assert.Contains(" Encodage terminé ! ", output)
         Assert.Contains(" Executer le fichier maintenant ? ", output)
         Assert.DoesNotContain("not ended", output)
-        Assert.Equal((1398000 \ 8) * 3, New FileInfo(mp4).Length)
+        Assert.Equal((10718000 \ 8) * 3, New FileInfo(mp4).Length)
     End Sub
 
     <Fact>

@@ -167,10 +167,10 @@ Public Class garmezo
             Return (False)
         End If
         garmezo_ini.Text = ""
-        ' Bits available for the video divided by the ratio of the AVS value to the D2V value.
-        ' Example: 600 MB gives 600 × 1,048,576 × 8 = 5,033,164,800 bits; with a ratio of 3600
-        ' that is 1,398,101. The result is cut to whole millions (1), and the encoder later gets 1
-        ' × 1000 = 1000 with -br.
+        ' Bits available for the video divided by the ratio of the AVS frame count to the D2V frame
+        ' rate, which the D2V gives in thousandths (25000 for 25 fps). Example: 600 MB gives 600 ×
+        ' 1,048,576 × 8 = 5,033,164,800 bits; 90000 frames / 25000 = 3.6 gives 1,398,101,333, cut
+        ' to 1398 Kb/s, and the encoder later gets 1398 × 1000 = 1,398,000 with -br.
         garmezo_br = (garmezo_vidsf.Text * (1024 ^ 2) * 8) / (garmezo_lecture_avs(1) / garmezo_lecture_d2v)
         Return Int(garmezo_br / (10 ^ 6))
     End Function
@@ -342,9 +342,8 @@ Public Class garmezo
         If garmezo_etape_enc = 1 Then
             garmezo_st.Close()
             garmezo_progress.Minimum = 0
-            ' The bar maximum is the target video size in bytes. Example: 600 MB gives
-            ' 629,145,600.
-            garmezo_progress.Maximum = garmezo_vidsf.Text * (1024 ^ 2)
+            ' The bar maximum is the target video size in KB. Example: 600 MB gives 614,400.
+            garmezo_progress.Maximum = garmezo_vidsf.Text * 1024
             garmezo_progress.Value = 0
             Do Until garmezo_proco.HasExited = True
                 Application.DoEvents()
@@ -356,8 +355,8 @@ Public Class garmezo
                         Label2.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
                         ' Setting Value above Maximum throws ArgumentOutOfRangeException, so
                         ' larger sizes leave the bar where it was.
-                        If redmp4ss < garmezo_progress.Maximum Then
-                            garmezo_progress.Value = redmp4ss
+                        If redmp4ss \ 1024 < garmezo_progress.Maximum Then
+                            garmezo_progress.Value = redmp4ss \ 1024
                         End If
                         garmezo_progress.Refresh()
                     End If
@@ -388,7 +387,7 @@ Public Class garmezo
             garmezo_progress.Minimum = 0
             ' The second pass is measured by output file size, like the one-pass case, so the
             ' stream is no longer read.
-            garmezo_progress.Maximum = garmezo_vidsf.Text * (1024 ^ 2)
+            garmezo_progress.Maximum = garmezo_vidsf.Text * 1024
             garmezo_progress.Value = 0
             garmezo_st.Close()
             Do Until garmezo_proco.HasExited = True
@@ -397,8 +396,8 @@ Public Class garmezo
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
                         Label2.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
-                        If redmp4ss < garmezo_progress.Maximum Then
-                            garmezo_progress.Value = redmp4ss
+                        If redmp4ss \ 1024 < garmezo_progress.Maximum Then
+                            garmezo_progress.Value = redmp4ss \ 1024
                         End If
                         garmezo_progress.Refresh()
                     End If
