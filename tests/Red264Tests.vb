@@ -43,7 +43,7 @@ Public Class Red264Tests
                 Assert.Equal("Désactivé", .garmezo_anim.Text)
                 Assert.True(.garmezo_f.ReadOnly)
                 Assert.True(.garmezo_audiof.ReadOnly)
-                Assert.False(.Button2.Enabled)
+                Assert.False(.garmezo_stop.Enabled)
                 Assert.StartsWith("Mémoire libre: ", .garmezo_mem.Text)
             End With
         End Using
@@ -54,7 +54,7 @@ Public Class Red264Tests
         Using g As garmezo = Opened()
             Choose(g, Avs)
             Assert.Equal(Avs, g.garmezo_avs_t.Text)
-            Assert.Equal("example/film.d2v", g.TextBox1.Text)
+            Assert.Equal("example/film.d2v", g.garmezo_d2v_t.Text)
             Assert.Equal(Path.ChangeExtension(Avs, ".mp4"), g.Garmezo_fs_mp4.FileName)
             Assert.False(g.garmezo_f.ReadOnly)
             Assert.False(g.garmezo_audiof.ReadOnly)
@@ -80,9 +80,9 @@ Public Class Red264Tests
     <Fact>
     Public Sub ChangeD2v_RefusedWithoutAvs()
         Using g As garmezo = Opened()
-            Dim seen As List(Of String) = Answering(AddressOf g.Button1.PerformClick, DialogResult.Cancel, DialogResult.OK)
+            Dim seen As List(Of String) = Answering(AddressOf g.garmezo_d2v_p.PerformClick, DialogResult.Cancel, DialogResult.OK)
             Assert.Equal("Désolé mais le fichier AVS n'est pas sélectionné !", seen(1))
-            Assert.Equal("", g.TextBox1.Text)
+            Assert.Equal("", g.garmezo_d2v_t.Text)
         End Using
     End Sub
 
@@ -108,7 +108,7 @@ Public Class Red264Tests
             Assert.Equal({"Poids Audio Incorrect."}, Answering(AddressOf g.garmezo_enc.PerformClick, DialogResult.OK))
             g.garmezo_audiof.Text = "100"
             Assert.Equal({"Vous devez fournir un fichier de Sortie pour continuer."}, Answering(AddressOf g.garmezo_enc.PerformClick, DialogResult.OK))
-            Assert.False(g.Button2.Enabled)
+            Assert.False(g.garmezo_stop.Enabled)
         End Using
     End Sub
 
@@ -134,7 +134,7 @@ Public Class Red264Tests
             Assert.Equal("2", g.garmezo_bitf.Text)
             Assert.Equal({"Encodage échoué !"}, Answering(AddressOf g.garmezo_enc.PerformClick, DialogResult.OK))
             Assert.True(g.garmezo_enc.Enabled)
-            Assert.False(g.Button2.Enabled)
+            Assert.False(g.garmezo_stop.Enabled)
         End Using
     End Sub
 

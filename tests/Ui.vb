@@ -103,7 +103,7 @@ Friend Module Ui
                     ' Stop is clicked from a timer, since the encode keeps the message loop.
                     Dim stopper As New Timer With {.Interval = 200, .Enabled = True}
                     AddHandler stopper.Tick, Sub()
-                                                 If File.Exists(args(3)) Then stopper.Stop() : g.Button2.PerformClick()
+                                                 If File.Exists(args(3)) Then stopper.Stop() : g.garmezo_stop.PerformClick()
                                              End Sub
                     Answering(AddressOf g.garmezo_enc.PerformClick, DialogResult.Yes)
                 End If

@@ -51,12 +51,12 @@ Partial Class garmezo
         Me.garmezo_ini = New System.Windows.Forms.Label
         Me.garmezo_ressource = New System.Windows.Forms.Timer(Me.components)
         Me.garmezo_mem = New System.Windows.Forms.Label
-        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.garmezo_d2v_t = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Garmezo_fo_d2v = New System.Windows.Forms.OpenFileDialog
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.Label2 = New System.Windows.Forms.Label
+        Me.garmezo_d2v_p = New System.Windows.Forms.Button
+        Me.garmezo_stop = New System.Windows.Forms.Button
+        Me.garmezo_poids_mp4 = New System.Windows.Forms.Label
         Me.garmezo_inf.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -366,13 +366,13 @@ Partial Class garmezo
         Me.garmezo_mem.Size = New System.Drawing.Size(0, 13)
         Me.garmezo_mem.TabIndex = 12
         '
-        'TextBox1
+        'garmezo_d2v_t
         '
-        Me.TextBox1.Location = New System.Drawing.Point(12, 66)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.ReadOnly = True
-        Me.TextBox1.Size = New System.Drawing.Size(454, 20)
-        Me.TextBox1.TabIndex = 14
+        Me.garmezo_d2v_t.Location = New System.Drawing.Point(12, 66)
+        Me.garmezo_d2v_t.Name = "garmezo_d2v_t"
+        Me.garmezo_d2v_t.ReadOnly = True
+        Me.garmezo_d2v_t.Size = New System.Drawing.Size(454, 20)
+        Me.garmezo_d2v_t.TabIndex = 14
         '
         'Label1
         '
@@ -391,32 +391,32 @@ Partial Class garmezo
         Me.Garmezo_fo_d2v.Filter = "Fichiers D2V|*.d2v"
         Me.Garmezo_fo_d2v.Title = "SelvaZo Creative"
         '
-        'Button1
+        'garmezo_d2v_p
         '
-        Me.Button1.Location = New System.Drawing.Point(472, 63)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(79, 23)
-        Me.Button1.TabIndex = 15
-        Me.Button1.Text = "Modifier"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.garmezo_d2v_p.Location = New System.Drawing.Point(472, 63)
+        Me.garmezo_d2v_p.Name = "garmezo_d2v_p"
+        Me.garmezo_d2v_p.Size = New System.Drawing.Size(79, 23)
+        Me.garmezo_d2v_p.TabIndex = 15
+        Me.garmezo_d2v_p.Text = "Modifier"
+        Me.garmezo_d2v_p.UseVisualStyleBackColor = True
         '
-        'Button2
+        'garmezo_stop
         '
-        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.Location = New System.Drawing.Point(395, 397)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 16
-        Me.Button2.Text = "Stop"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.garmezo_stop.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.garmezo_stop.Location = New System.Drawing.Point(395, 397)
+        Me.garmezo_stop.Name = "garmezo_stop"
+        Me.garmezo_stop.Size = New System.Drawing.Size(75, 23)
+        Me.garmezo_stop.TabIndex = 16
+        Me.garmezo_stop.Text = "Stop"
+        Me.garmezo_stop.UseVisualStyleBackColor = True
         '
-        'Label2
+        'garmezo_poids_mp4
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(144, 402)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(0, 13)
-        Me.Label2.TabIndex = 17
+        Me.garmezo_poids_mp4.AutoSize = True
+        Me.garmezo_poids_mp4.Location = New System.Drawing.Point(144, 402)
+        Me.garmezo_poids_mp4.Name = "garmezo_poids_mp4"
+        Me.garmezo_poids_mp4.Size = New System.Drawing.Size(0, 13)
+        Me.garmezo_poids_mp4.TabIndex = 17
         '
         'garmezo
         '
@@ -424,10 +424,10 @@ Partial Class garmezo
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(559, 422)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.garmezo_poids_mp4)
+        Me.Controls.Add(Me.garmezo_stop)
+        Me.Controls.Add(Me.garmezo_d2v_p)
+        Me.Controls.Add(Me.garmezo_d2v_t)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.garmezo_mem)
         Me.Controls.Add(Me.garmezo_ini)
@@ -486,11 +486,11 @@ Partial Class garmezo
     Friend WithEvents garmezo_mem As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents garmezo_getinf As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents garmezo_d2v_t As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Garmezo_fo_d2v As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents garmezo_d2v_p As System.Windows.Forms.Button
+    Friend WithEvents garmezo_stop As System.Windows.Forms.Button
+    Friend WithEvents garmezo_poids_mp4 As System.Windows.Forms.Label
 
 End Class

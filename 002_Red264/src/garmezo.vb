@@ -15,7 +15,7 @@ Public Class garmezo
         garmezo_f.ReadOnly = True
         garmezo_load_ok = 1
         garmezo_mem.Text = "Mémoire libre: " & Int(My.Computer.Info.AvailablePhysicalMemory / 10 ^ 6) & " Mo"
-        Button2.Enabled = False
+        garmezo_stop.Enabled = False
         Me.Refresh()
     End Sub
     Public Sub garmezo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -57,7 +57,7 @@ Public Class garmezo
         garmezo_f.ReadOnly = False
         ' The quoted source path from the script becomes the D2V path that the bitrate calculation
         ' reads.
-        TextBox1.Text = garmezo_lecture_avs(2)
+        garmezo_d2v_t.Text = garmezo_lecture_avs(2)
     End Sub
 
     Private Sub garmezo_mp4_p_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_mp4_p.Click
@@ -132,7 +132,7 @@ Public Class garmezo
         Dim garmezo_d2v_cont As String = ""
         Dim garmezo_line_lect As String = ""
         Dim garmezo_d2v_file As String
-        garmezo_d2v_file = TextBox1.Text
+        garmezo_d2v_file = garmezo_d2v_t.Text
         If File.Exists(garmezo_d2v_file) = False Then
             MsgBox("Fichier D2V Introuvable.", MsgBoxStyle.Critical, "SelvaZo Creative")
             End
@@ -218,7 +218,7 @@ Public Class garmezo
     End Function
     Private Sub garmezo_enc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_enc.Click
         garmezo_ini.Text = ""
-        Label2.Text = ""
+        garmezo_poids_mp4.Text = ""
         If garmezo_avs_t.Text = "" Then
             MsgBox("Vous devez fournir un fichier AVS pour continuer.", MsgBoxStyle.Exclamation, "SelvaZo Creative")
             Exit Sub
@@ -231,7 +231,7 @@ Public Class garmezo
             MsgBox("Vous devez fournir un fichier de Sortie pour continuer.", MsgBoxStyle.Exclamation, "SelvaZo Creative")
             Exit Sub
         End If
-        If TextBox1.Text = "" Then
+        If garmezo_d2v_t.Text = "" Then
             MsgBox("Vous devez fournir un fichier D2V pour continuer.", MsgBoxStyle.Exclamation, "SelvaZo Creative")
             Exit Sub
         End If
@@ -243,7 +243,7 @@ Public Class garmezo
         garmezo_thread = New Thread(AddressOf garmezo_encoder_get_app)
         garmezo_thread.IsBackground = True
         garmezo_thread.Start()
-        Button2.Enabled = True
+        garmezo_stop.Enabled = True
         garmezo_ini.Text = "Initialisation de l'encodage..."
     End Sub
     Private Sub garmezo_encoder_get_app()
@@ -257,7 +257,7 @@ Public Class garmezo
         Dim garmezo_enco_qual As String = "full"
         Dim garmezo_encmode As String = "2 PASS"
         Dim garmezo_etape_enc As Long = 0
-        Label2.Text = ""
+        garmezo_poids_mp4.Text = ""
         ' The value is always a multiple of 1000, so this check rejects only 0 or negative
         ' results.
         If garmezo_encbitrate < 20 Then
@@ -352,7 +352,7 @@ Public Class garmezo
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
-                        Label2.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
+                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
                         ' Setting Value above Maximum throws ArgumentOutOfRangeException, so
                         ' larger sizes leave the bar where it was.
                         If redmp4ss \ 1024 < garmezo_progress.Maximum Then
@@ -383,7 +383,7 @@ Public Class garmezo
                 End If
             Loop
             garmezo_ini.Text = "Etape d'encodage 2 / 2..."
-            Label2.Text = ""
+            garmezo_poids_mp4.Text = ""
             garmezo_progress.Minimum = 0
             ' The second pass is measured by output file size, like the one-pass case, so the
             ' stream is no longer read.
@@ -395,7 +395,7 @@ Public Class garmezo
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
-                        Label2.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
+                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
                         If redmp4ss \ 1024 < garmezo_progress.Maximum Then
                             garmezo_progress.Value = redmp4ss \ 1024
                         End If
@@ -410,22 +410,22 @@ Public Class garmezo
         If Not File.Exists(garmezo_mp4_t.Text) Or FileLen(garmezo_mp4_t.Text) < 1000 Then
             On Error Resume Next
             garmezo_ini.Text = ""
-            Label2.Text = ""
+            garmezo_poids_mp4.Text = ""
             garmezo_st.Close()
             garmezo_enc.Enabled = True
             garmezo_progress.Value = 0
-            Button2.Enabled = False
+            garmezo_stop.Enabled = False
             MsgBox("Encodage échoué !", MsgBoxStyle.Critical, "SelvaZo Creative")
             garmezo_proco.Close()
             Shell("tskill encavc", AppWinStyle.Hide)
         Else
             ' Encode
             garmezo_ini.Text = ""
-            Label2.Text = ""
+            garmezo_poids_mp4.Text = ""
             garmezo_st.Close()
             garmezo_enc.Enabled = True
             garmezo_progress.Value = 100
-            Button2.Enabled = False
+            garmezo_stop.Enabled = False
             MsgBox(" Encodage terminé ! ", MsgBoxStyle.Information, "SelvaZo Creative")
             Dim rennarespromp As Object = MsgBox(" Executer le fichier maintenant ? ", MsgBoxStyle.YesNo, "SelvaZo Creative")
             ' MsgBoxResult.Yes and DialogResult.Yes both have the value 6, so this comparison
@@ -455,7 +455,7 @@ Public Class garmezo
         Me.Refresh()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub garmezo_d2v_p_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_d2v_p.Click
         ' The dialog is shown before the AVS check, so a choice made without an AVS file is
         ' discarded.
         Dim redr As Object = Garmezo_fo_d2v.ShowDialog
@@ -477,10 +477,10 @@ Public Class garmezo
             Case Windows.Forms.DialogResult.Retry
                 Exit Sub
         End Select
-        TextBox1.Text = Garmezo_fo_d2v.FileName
+        garmezo_d2v_t.Text = Garmezo_fo_d2v.FileName
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub garmezo_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_stop.Click
         Dim redresp As Object = MsgBox("Êtes-vous sûr ?", MsgBoxStyle.YesNo, "SelvaZo Creative")
         ' Stopping kills the encoder and then ends the whole application.
         If redresp = Windows.Forms.DialogResult.Yes Then
@@ -488,7 +488,7 @@ Public Class garmezo
             Shell("tskill encavc", AppWinStyle.Hide)
             garmezo_ini.Text = ""
             garmezo_enc.Enabled = True
-            Button2.Enabled = False
+            garmezo_stop.Enabled = False
             garmezo_progress.Value = 0
             End
         End If
