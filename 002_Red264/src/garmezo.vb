@@ -85,7 +85,7 @@ Public Class garmezo
 
     End Sub
 
-    Public Function garmezo_lecture_avs(ByVal redred As Long)
+    Public Function garmezo_lecture_avs(ByVal redinfo As Long)
         Dim garmezo_avs_cont As String = ""
         Dim garmezo_line_lect As String = ""
         ' Every failure in this function ends the whole application with End rather than returning
@@ -108,7 +108,7 @@ Public Class garmezo
         End Try
 
         Try
-            If redred = 1 Then
+            If redinfo = 1 Then
                 ' The text starts with a line break, so index 15 holds the file's 15th line. The
                 ' value after its first "=" is returned.
                 Dim redspl() As String = garmezo_avs_cont.Split(vbCrLf)
@@ -182,11 +182,11 @@ Public Class garmezo
     Private Sub garmezo_f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_f.TextChanged
         If garmezo_load_ok = 1 Then
             Try
-                Dim redan As Long = garmezo_f.Text
-                Dim redena As Long = garmezo_audiof.Text
+                Dim redfinal As Long = garmezo_f.Text
+                Dim redaudio As Long = garmezo_audiof.Text
                 ' Video size = total − audio, in MB. Example: 700 − 100 = 600. This assignment
                 ' fires the bitrate recalculation.
-                garmezo_vidsf.Text = redan - redena
+                garmezo_vidsf.Text = redfinal - redaudio
             Catch ex As Exception
                 MsgBox("Uniquement des chiffres sont autorisés", MsgBoxStyle.Exclamation, "SelvaZo Creative")
                 ' Assigning the reset value fires this handler again with a numeric value.
@@ -198,9 +198,9 @@ Public Class garmezo
     Private Sub garmezo_audiof_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_audiof.TextChanged
         If garmezo_load_ok = 1 Then
             Try
-                Dim redan As Long = garmezo_f.Text
-                Dim redena As Long = garmezo_audiof.Text
-                garmezo_vidsf.Text = redan - redena
+                Dim redfinal As Long = garmezo_f.Text
+                Dim redaudio As Long = garmezo_audiof.Text
+                garmezo_vidsf.Text = redfinal - redaudio
             Catch ex As Exception
                 MsgBox("Uniquement des chiffres sont autorisés", MsgBoxStyle.Exclamation, "SelvaZo Creative")
                 garmezo_audiof.Text = 100
@@ -210,7 +210,7 @@ Public Class garmezo
     Public Function garmezo_isok()
         Try
             ' Only whether the calculation throws is checked. The value itself is discarded.
-            Dim redan As Long = garmezo_calcul_bitrate()
+            Dim redbitrate As Long = garmezo_calcul_bitrate()
             Return True
         Catch ex As Exception
             Return False
@@ -240,16 +240,16 @@ Public Class garmezo
             Exit Sub
         End If
         ' IsBackground lets the application exit while this thread is still running.
-        garmezo_thread = New Thread(AddressOf garmezo_encoder_get_app)
+        garmezo_thread = New Thread(AddressOf garmezo_encoder_run)
         garmezo_thread.IsBackground = True
         garmezo_thread.Start()
         garmezo_stop.Enabled = True
         garmezo_ini.Text = "Initialisation de l'encodage..."
     End Sub
-    Private Sub garmezo_encoder_get_app()
+    Private Sub garmezo_encoder_run()
         ' Mono's Windows Forms are not thread-safe, so the body runs on the UI thread; its polling
         ' loops let the window, and Stop, answer in the meantime.
-        If Me.InvokeRequired Then Me.Invoke(New MethodInvoker(AddressOf garmezo_encoder_get_app)) : Exit Sub
+        If Me.InvokeRequired Then Me.Invoke(New MethodInvoker(AddressOf garmezo_encoder_run)) : Exit Sub
         Dim garmezo_encbitrate As Long = (garmezo_calcul_bitrate() * 1000)
         Dim garmezo_anim_s As String = ""
         Dim garmezo_st As StreamReader
@@ -296,7 +296,7 @@ Public Class garmezo
         End Select
         garmezo_enc.Enabled = False
         Me.Refresh()
-        Dim redrresultat(100) As String
+        Dim redresultat(100) As String
         garmezo_proco.StartInfo.FileName = "encavc.exe"
         garmezo_proco.StartInfo.UseShellExecute = False
         garmezo_proco.StartInfo.CreateNoWindow = True
@@ -312,11 +312,11 @@ Public Class garmezo
         ' text after "/" equal to 2 selects the two-pass path.
         For ii As Long = 0 To 100
             garmezo_line = garmezo_st.ReadLine
-            redrresultat(ii) = garmezo_line
+            redresultat(ii) = garmezo_line
             If InStr(garmezo_line, "-- Start processing", CompareMethod.Text) Then
-                Dim redaaa() As String = garmezo_line.Split("/")
-                Dim redaa1 As String = Trim(redaaa(1))
-                If redaa1 = 2 Then
+                Dim redparts() As String = garmezo_line.Split("/")
+                Dim redpasses As String = Trim(redparts(1))
+                If redpasses = 2 Then
                     garmezo_ini.Text = "Etape d'encodage 1 / 2..."
                     garmezo_etape_enc = 2
                     Me.Refresh()
@@ -331,13 +331,13 @@ Public Class garmezo
         Next
         ' Fixed header line indices are copied to the info box with tabs and carriage returns
         ' removed.
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(13), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(18), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(20), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(21), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(22), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(23), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redrresultat(24), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(13), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(18), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(20), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(21), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(22), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(23), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(24), Chr(9), ""), vbCr, "") & vbCrLf
         ' One Pass Encoding.
         If garmezo_etape_enc = 1 Then
             garmezo_st.Close()
@@ -351,12 +351,12 @@ Public Class garmezo
                 ' the loop's iterations.
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
-                        Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
-                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
+                        Dim redmp4size As Long = FileLen(garmezo_mp4_t.Text)
+                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4size & " octects."
                         ' Setting Value above Maximum throws ArgumentOutOfRangeException, so
                         ' larger sizes leave the bar where it was.
-                        If redmp4ss \ 1024 < garmezo_progress.Maximum Then
-                            garmezo_progress.Value = redmp4ss \ 1024
+                        If redmp4size \ 1024 < garmezo_progress.Maximum Then
+                            garmezo_progress.Value = redmp4size \ 1024
                         End If
                         garmezo_progress.Refresh()
                     End If
@@ -373,13 +373,12 @@ Public Class garmezo
                 ' In the first pass, the text after the first "*" up to the first "." is read as a
                 ' whole percent. Reaching 100 moves on to the second pass.
                 If InStr(garmezo_line, "completed", CompareMethod.Text) <> 0 Then
-                    Dim redaaa() As String = garmezo_line.Split("*")
-                    Dim redaa1 As String = redaaa(1)
-                    Dim redaa2() As String = redaa1.Split(".")
-                    Dim redaa3 As Long = Trim(redaa2(0))
-                    garmezo_progress.Value = redaa3
+                    Dim redparts() As String = garmezo_line.Split("*")
+                    Dim redpercent_parts() As String = redparts(1).Split(".")
+                    Dim redpercent As Long = Trim(redpercent_parts(0))
+                    garmezo_progress.Value = redpercent
                     garmezo_progress.Refresh()
-                    If redaa3 = 100 Then Exit Do
+                    If redpercent = 100 Then Exit Do
                 End If
             Loop
             garmezo_ini.Text = "Etape d'encodage 2 / 2..."
@@ -394,10 +393,10 @@ Public Class garmezo
                 Application.DoEvents()
                 If CInt(Int((3 * Rnd()) + 1)) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
-                        Dim redmp4ss As Long = FileLen(garmezo_mp4_t.Text)
-                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4ss & " octects."
-                        If redmp4ss \ 1024 < garmezo_progress.Maximum Then
-                            garmezo_progress.Value = redmp4ss \ 1024
+                        Dim redmp4size As Long = FileLen(garmezo_mp4_t.Text)
+                        garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4size & " octects."
+                        If redmp4size \ 1024 < garmezo_progress.Maximum Then
+                            garmezo_progress.Value = redmp4size \ 1024
                         End If
                         garmezo_progress.Refresh()
                     End If
@@ -458,12 +457,12 @@ Public Class garmezo
     Private Sub garmezo_d2v_p_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_d2v_p.Click
         ' The dialog is shown before the AVS check, so a choice made without an AVS file is
         ' discarded.
-        Dim redr As Object = Garmezo_fo_d2v.ShowDialog
+        Dim redd2v_result As Object = Garmezo_fo_d2v.ShowDialog
         If garmezo_avs_t.Text = "" Then
             MsgBox("Désolé mais le fichier AVS n'est pas sélectionné !", MsgBoxStyle.Exclamation, "SelvaZo Creative")
             Exit Sub
         End If
-        Select Case redr
+        Select Case redd2v_result
             Case Windows.Forms.DialogResult.Cancel
                 Exit Sub
             Case Windows.Forms.DialogResult.Abort
