@@ -164,7 +164,7 @@ Public Class garmezo
         Dim garmezo_br As Long = 0
         If garmezo_avs_t.Text = "" Then
             MsgBox("Vous devez fournir un fichier AVS pour continuer.", MsgBoxStyle.Exclamation, "SelvaZo Creative")
-            Return (False)
+            Return False
         End If
         garmezo_ini.Text = ""
         ' Bits available for the video divided by the ratio of the AVS frame count to the D2V frame
@@ -250,7 +250,7 @@ Public Class garmezo
         ' Mono's Windows Forms are not thread-safe, so the body runs on the UI thread; its polling
         ' loops let the window, and Stop, answer in the meantime.
         If Me.InvokeRequired Then Me.Invoke(New MethodInvoker(AddressOf garmezo_encoder_run)) : Exit Sub
-        Dim garmezo_encbitrate As Long = (garmezo_calcul_bitrate() * 1000)
+        Dim garmezo_encbitrate As Long = garmezo_calcul_bitrate() * 1000
         Dim garmezo_anim_s As String = ""
         Dim garmezo_st As StreamReader
         Dim garmezo_line As String
@@ -331,13 +331,13 @@ Public Class garmezo
         Next
         ' Fixed header line indices are copied to the info box with tabs and carriage returns
         ' removed.
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(13), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(18), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(20), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(21), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(22), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(23), Chr(9), ""), vbCr, "") & vbCrLf
-        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(24), Chr(9), ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(13), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(18), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(20), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(21), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(22), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(23), vbTab, ""), vbCr, "") & vbCrLf
+        garmezo_getinf.Text = garmezo_getinf.Text & Replace(Replace(redresultat(24), vbTab, ""), vbCr, "") & vbCrLf
         ' One Pass Encoding.
         If garmezo_etape_enc = 1 Then
             garmezo_st.Close()
@@ -349,7 +349,7 @@ Public Class garmezo
                 Application.DoEvents()
                 ' Int(3 × Rnd() + 1) is 1, 2 or 3, so the file size is read on about a third of
                 ' the loop's iterations.
-                If CInt(Int((3 * Rnd()) + 1)) = 3 Then
+                If Int(3 * Rnd() + 1) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4size As Long = FileLen(garmezo_mp4_t.Text)
                         garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4size & " octects."
@@ -391,7 +391,7 @@ Public Class garmezo
             garmezo_st.Close()
             Do Until garmezo_proco.HasExited = True
                 Application.DoEvents()
-                If CInt(Int((3 * Rnd()) + 1)) = 3 Then
+                If Int(3 * Rnd() + 1) = 3 Then
                     If (File.Exists(garmezo_mp4_t.Text)) Then
                         Dim redmp4size As Long = FileLen(garmezo_mp4_t.Text)
                         garmezo_poids_mp4.Text = "Poids du fichier MP4 actuel: " & redmp4size & " octects."
@@ -426,10 +426,7 @@ Public Class garmezo
             garmezo_progress.Value = 100
             garmezo_stop.Enabled = False
             MsgBox(" Encodage terminé ! ", MsgBoxStyle.Information, "SelvaZo Creative")
-            Dim rennarespromp As Object = MsgBox(" Executer le fichier maintenant ? ", MsgBoxStyle.YesNo, "SelvaZo Creative")
-            ' MsgBoxResult.Yes and DialogResult.Yes both have the value 6, so this comparison
-            ' holds when Yes is clicked.
-            If rennarespromp = Windows.Forms.DialogResult.Yes Then
+            If MsgBox(" Executer le fichier maintenant ? ", MsgBoxStyle.YesNo, "SelvaZo Creative") = MsgBoxResult.Yes Then
                 On Error Resume Next
                 Dim redProc_run As New Process
                 ' With the .NET Framework default UseShellExecute = True, the MP4 opens in the
@@ -480,9 +477,8 @@ Public Class garmezo
     End Sub
 
     Private Sub garmezo_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles garmezo_stop.Click
-        Dim redresp As Object = MsgBox("Êtes-vous sûr ?", MsgBoxStyle.YesNo, "SelvaZo Creative")
         ' Stopping kills the encoder and then ends the whole application.
-        If redresp = Windows.Forms.DialogResult.Yes Then
+        If MsgBox("Êtes-vous sûr ?", MsgBoxStyle.YesNo, "SelvaZo Creative") = MsgBoxResult.Yes Then
             On Error Resume Next
             Shell("tskill encavc", AppWinStyle.Hide)
             garmezo_ini.Text = ""
